@@ -1,0 +1,64 @@
+Public Class ListeAdd
+
+    Friend f As FormP 'formulaire source
+    Public Sub New(ByVal fo As FormP)
+
+        f = fo
+        ' Cet appel est requis par le concepteur.
+        InitializeComponent()
+        ' Ajoutez une initialisation quelconque après l'appel InitializeComponent().
+    End Sub
+
+    Private Sub BtnSuppToutesListes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuppToutesListes.Click
+        Dim record_supp As C_TOOL
+        If Me.TextNomListe.Text = "" Then
+            MsgBox("Aucun nom")
+        Else
+            record_supp = New C_TOOL
+            record_supp.GROUPE_TOOL = Me.TextNomListe.Text
+            record_supp.TYPE_ELEMENT = 1
+            record_supp.TYPE_TOOL = ""
+            record_supp.NOM_TOOL = ""
+            record_supp.ID_STR += "LISTE" & CInt(Rnd() * 5000)  'creation d'un Id_str
+            f.toolbase.Add(record_supp)
+            f.ChargeListes()
+            f.ComboGroupe.Text = Me.TextNomListe.Text
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub BtnAnnuler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAnnuler.Click
+        Me.Close()
+    End Sub
+
+    Private Sub BoxSupp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        '---------------------------------------------------------------------------------
+        'traduction des textes suivant la langue
+        '----------------------------------------------------------------------------------
+
+        traduction()
+    End Sub
+    Sub traduction()
+
+        '---------------------------------------------------------------------------------
+        'traduction des textes suivant la langue
+        '----------------------------------------------------------------------------------
+
+        Select Case WriteUserFolder.LangageApplication
+            Case "fr-FR"
+
+            Case "base"
+                Me.Text = "Nouvelle liste d'outils"
+                Me.LabelNomdeLaListe.Text = "Nom de la liste :"
+                Me.BtnSuppToutesListes.Text = "Ajouter cette liste"
+                Me.BtnAnnuler.Text = "Annuler"
+            Case "it-IT"
+                Me.Text = "Nuovo elenco di utensili da taglio"
+                Me.LabelNomdeLaListe.Text = "Nome elenco:"
+                Me.BtnSuppToutesListes.Text = "Aggiungi alla lista"
+                Me.BtnAnnuler.Text = "Annullare"
+        End Select
+    End Sub
+
+End Class
