@@ -62,14 +62,14 @@ Module Aquisition_fichiers_ext
         ofd.Dispose()
     End Function
     ''' <summary>
-    ''' Returns the text after the last backslash. If Dir finds no such file, a message is shown and
+    ''' Returns the text after the last path separator. If Dir finds no such file, a message is shown and
     ''' an empty string is returned.
     ''' </summary>
     Function Nomfichier(ByVal nomcomplet As String) As String
         Dim L() As String
         Dim T As String
         If Dir(nomcomplet) <> "" Then
-            L = Split(nomcomplet, "\", -1, CompareMethod.Text)
+            L = Split(nomcomplet, IO.Path.DirectorySeparatorChar, -1, CompareMethod.Text)
             T = L(UBound(L))
             Nomfichier = T
         Else
@@ -151,7 +151,7 @@ Module Aquisition_fichiers_ext
 
         ' Save the image.
         Try
-            source_bm.Save(FileImg, JpegEI, params)
+            source_bm.Save(FileImg.Replace("\", IO.Path.DirectorySeparatorChar), JpegEI, params)
         Catch ex As Exception
         End Try
 
@@ -171,7 +171,7 @@ Module Aquisition_fichiers_ext
         Dim source_bm As Bitmap
         Dim source_gr As Graphics
 
-        Dim img As Image = Image.FromFile(FileSource)
+        Dim img As Image = Image.FromFile(FileSource.Replace("\", IO.Path.DirectorySeparatorChar))
         ' Set up an EncoderParameters object to specify
         ' the JPEG image quality.
         Dim params As New EncoderParameters(1)

@@ -35,11 +35,12 @@ Public Class FormP
         If LangageApplication = "" Then LangageApplication = Thread.CurrentThread.CurrentUICulture.ToString
 
         ' The checks run in order on the updated value. A tag that matches none of them is kept
-        ' and saved as it is. "de" and "nl" both map to nl-NL.
+        ' and saved as it is. A tag holding "de" becomes de-DE, one holding "nl" nl-NL.
         If LangageApplication.IndexOf("fr") <> -1 Then LangageApplication = "fr-FR"
         If LangageApplication.IndexOf("en") <> -1 Then LangageApplication = "en-US"
         If LangageApplication.IndexOf("it") <> -1 Then LangageApplication = "it-IT"
-        If LangageApplication.IndexOf("de") <> -1 Or LangageApplication.IndexOf("nl") <> -1 Then LangageApplication = "nl-NL"
+        If LangageApplication.IndexOf("de") <> -1 Then LangageApplication = "de-DE"
+        If LangageApplication.IndexOf("nl") <> -1 Then LangageApplication = "nl-NL"
         If LangageApplication.IndexOf("pt") <> -1 Then LangageApplication = "pt-BR"
 
         ' The normalized tag is written back, so the next start reads it instead of the system
@@ -348,7 +349,7 @@ Public Class FormP
             If toolactive.IMAGE_TOOL <> id Then changeimage = True
 
             toolactive.IMAGE_TOOL = id
-            tool_vue.Image = Image.FromFile(UserFolder & "\images\" & id)
+            tool_vue.Image = Image.FromFile((UserFolder & "\images\" & id).Replace("\", IO.Path.DirectorySeparatorChar))
 
             If changeimage Then DataGridToolsCharge()
         Catch ex As Exception
@@ -432,7 +433,7 @@ Public Class FormP
 
 
         If System.IO.File.Exists(UserFolder & "\images\" & toolactive.IMAGE_TOOL) Then
-            tool_vue.Image = Image.FromFile(UserFolder & "\images\" & toolactive.IMAGE_TOOL)
+            tool_vue.Image = Image.FromFile((UserFolder & "\images\" & toolactive.IMAGE_TOOL).Replace("\", IO.Path.DirectorySeparatorChar))
         Else
             tool_vue.Image = Nothing
         End If
@@ -909,7 +910,7 @@ Public Class FormP
         If toolactive.IMAGE_TOOL Is Nothing Then toolactive.IMAGE_TOOL = "z_notool.jpg"
 
         'mise à jours de l'image
-        tool_vue.Image = Image.FromFile(UserFolder & "\images\" & toolactive.IMAGE_TOOL)
+        tool_vue.Image = Image.FromFile((UserFolder & "\images\" & toolactive.IMAGE_TOOL).Replace("\", IO.Path.DirectorySeparatorChar))
 
         'Mise à jours du groupe 
 
@@ -946,7 +947,7 @@ Public Class FormP
 
         Try
             toolactive.IMAGE_TOOL = ComboImages.Text
-            tool_vue.Image = Image.FromFile(UserFolder & "\images\" & toolactive.IMAGE_TOOL).Clone
+            tool_vue.Image = Image.FromFile((UserFolder & "\images\" & toolactive.IMAGE_TOOL).Replace("\", IO.Path.DirectorySeparatorChar)).Clone
         Catch ex As Exception
         End Try
     End Sub

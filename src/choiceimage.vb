@@ -46,6 +46,34 @@ Public Class choiceimage
         imgsupp = imgsupp + img_distant + ";"
         ListeImage()
     End Sub
+    ''' <summary>
+    ''' Fills Panel_Images with one thumbnail per .jpg of the images folder, five to a row, each with a
+    ''' delete icon beside it. Both carry the bare file name in Tag.
+    ''' </summary>
+    Sub ListeImage()
+        Panel_Images.Controls.Clear()
+        Dim n As Integer = 0
+        For Each fichier As String In IO.Directory.GetFiles(UserFolder & "\images", "*.jpg")
+            Dim vignette As New PictureBox
+            vignette.Tag = IO.Path.GetFileName(fichier)
+            vignette.SizeMode = PictureBoxSizeMode.Zoom
+            vignette.SetBounds((n Mod 5) * 106 + 4, (n \ 5) * 90 + 4, 80, 80)
+            vignette.Cursor = Cursors.Hand
+            Using img As Image = Image.FromFile(fichier.Replace("\", IO.Path.DirectorySeparatorChar))
+                vignette.Image = New Bitmap(img)
+            End Using
+            AddHandler vignette.Click, AddressOf Fgen.chargeimage
+            Dim supp As New PictureBox
+            supp.Tag = vignette.Tag
+            supp.Image = p_supp.Image
+            supp.SetBounds(vignette.Right + 2, vignette.Top, p_supp.Width, p_supp.Height)
+            supp.Cursor = Cursors.Hand
+            AddHandler supp.Click, AddressOf suppimage
+            Panel_Images.Controls.Add(vignette)
+            Panel_Images.Controls.Add(supp)
+            n += 1
+        Next
+    End Sub
     Sub traduction()
         ' Only "base" and "it-IT" replace texts. Any other value, fr-FR included, keeps the
         ' designer's English texts.

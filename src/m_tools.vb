@@ -453,3 +453,10 @@ Public Class C_TOOLS
 
     End Sub
 End Class
+
+''' <summary>
+''' Values of C_TOOL.TYPE_ELEMENT.
+''' </summary>
+Public Enum etypeelement
+    TOOL = 0
+End Enum
