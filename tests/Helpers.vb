@@ -37,18 +37,29 @@ Module Helpers
         Return (UserFolder & "\" & nom).Replace("\", Path.DirectorySeparatorChar)
     End Function
 
-    ''' <summary>Runs action, closes the message box it shows and returns its text (Nothing when none).</summary>
-    Function Answer(action As Action) As String
+    ''' <summary>
+    ''' Runs action and answers the modal window it opens: a message box is closed and its text
+    ''' returned, a file dialog is given fichier and opened, any other dialog is closed.
+    ''' </summary>
+    Function Answer(action As Action, Optional fichier As String = Nothing) As String
         Dim texte As String = Nothing
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each fo As Form In Application.OpenForms
-                                   If fo.GetType().Name = "MessageBoxForm" Then
-                                       texte = fo.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(fo)
-                                       t.Stop()
-                                       fo.Close()
-                                       Exit For
-                                   End If
+                                   Select Case fo.GetType().Name
+                                       Case "MessageBoxForm"
+                                           texte = Champ(fo, "msgbox_text")
+                                       Case "DialogForm"
+                                           Dim dialogue As Object = Champ(fo, "owner")
+                                           Champ(dialogue, "fileNameComboBox").Text = fichier
+                                           Champ(dialogue, "openSaveButton").PerformClick()
+                                       Case "PrintPreviewDialog"
+                                       Case Else
+                                           Continue For
+                                   End Select
+                                   t.Stop()
+                                   If fo.Visible Then fo.Close()
+                                   Exit For
                                Next
                            End Sub
         t.Start()
@@ -56,4 +67,55 @@ Module Helpers
         t.Stop()
         Return texte
     End Function
+
+    Private Function Champ(o As Object, nom As String) As Object
+        Return o.GetType().GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o)
+    End Function
+
+    ''' <summary>A click on a grid cell, as the mouse gives it.</summary>
+    Sub CellClick(grille As DataGridView, colonne As Integer, ligne As Integer)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grille, {New DataGridViewCellEventArgs(colonne, ligne)})
+    End Sub
+
+    ''' <summary>A click on a control that has no PerformClick.</summary>
+    Sub Clique(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The last open window of type T.</summary>
+    Function Fenetre(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>Types a tool type in the add box, presses the green cross and saves the new tool.</summary>
+    Function AddTool(f As FormP, type As String) As C_TOOL
+        f.ChoixTitre.Text = type
+        f.Add_Op.PerformClick()
+        f.BtnSaveTool.PerformClick()
+        Return f.toolactive
+    End Function
+
+    ''' <summary>Creates a tool list through its dialog; it is then the list shown.</summary>
+    Sub AddList(f As FormP, nom As String)
+        f.BtnAddGroupe.PerformClick()
+        Dim dialogue As ListeAdd = Fenetre(Of ListeAdd)()
+        dialogue.TextNomListe.Text = nom
+        dialogue.BtnSuppToutesListes.PerformClick()
+    End Sub
+
+    ''' <summary>The .lto export of a list.</summary>
+    Function Lto(nom As String) As String
+        Return File.ReadAllText(UserFile("listoftools\" & nom & ".lto"))
+    End Function
+End Module
+
+Module Attente
+    ''' <summary>Lets the window run for a while, so that its timers tick.</summary>
+    Sub Attendre(ms As Integer)
+        Dim fin As Date = Date.Now.AddMilliseconds(ms)
+        While Date.Now < fin
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
 End Module
