@@ -63,13 +63,20 @@ Module Helpers
                                Next
                            End Sub
         t.Start()
-        action()
-        t.Stop()
+        Try
+            action()
+        Finally
+            t.Stop()
+        End Try
         Return texte
     End Function
 
     Private Function Champ(o As Object, nom As String) As Object
-        Return o.GetType().GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o)
+        Dim type As Type = o.GetType()
+        While type.GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) Is Nothing
+            type = type.BaseType
+        End While
+        Return type.GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o)
     End Function
 
     ''' <summary>A click on a grid cell, as the mouse gives it.</summary>
@@ -107,9 +114,7 @@ Module Helpers
     Function Lto(nom As String) As String
         Return File.ReadAllText(UserFile("listoftools\" & nom & ".lto"))
     End Function
-End Module
 
-Module Attente
     ''' <summary>Lets the window run for a while, so that its timers tick.</summary>
     Sub Attendre(ms As Integer)
         Dim fin As Date = Date.Now.AddMilliseconds(ms)
