@@ -62,8 +62,8 @@ Module Aquisition_fichiers_ext
         ofd.Dispose()
     End Function
     ''' <summary>
-    ''' Returns the text after the last path separator. If Dir finds no such file, a message is shown and
-    ''' an empty string is returned.
+    ''' Returns the text after the last path separator. If Dir finds no such file, a message is
+    ''' shown and an empty string is returned.
     ''' </summary>
     Function Nomfichier(ByVal nomcomplet As String) As String
         Dim L() As String
