@@ -21,9 +21,9 @@ Public Class ToolAdd
     End Sub
 
     ''' <summary>
-    ''' Replaces the designer columns in a fixed order: 0 hidden id, 1 hidden number, 2 title, 3
-    ''' type, 4 add icon. Rows from toRow fill them in that order, and the click and formatting
-    ''' handlers read columns 0 and 4.
+    ''' Replaces the designer columns in a fixed order: 0 hidden id, 1 hidden number, 2 machine, 3
+    ''' title, 4 type, 5 add icon. Rows from toRow fill them in that order, and the click and
+    ''' formatting handlers read columns 0 and 5.
     ''' </summary>
     Private Sub MiseEnFormeGrille()
         ' renvoie vers la grille et construit 
@@ -43,6 +43,11 @@ Public Class ToolAdd
         txtcc.Width = 35
         txtcc.Visible = False
         DataGridTools.Columns.Add(txtcc)
+
+        Dim machine As New DataGridViewTextBoxColumn
+        machine.HeaderText = colMachine
+        machine.ReadOnly = True
+        DataGridTools.Columns.Add(machine)
 
         Dim nom As New DataGridViewTextBoxColumn
         nom.HeaderText = "Titre"
@@ -86,7 +91,7 @@ Public Class ToolAdd
     End Sub
 
     Private Sub DataGridTools_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DataGridTools.CellFormatting
-        If e.ColumnIndex = 4 Then
+        If e.ColumnIndex = 5 Then
             e.Value = iml.Images(0)
         End If
     End Sub
@@ -97,7 +102,7 @@ Public Class ToolAdd
         If Not (iii = -1) Then
             Dim cptt As String = DataGridTools.Rows(iii).Cells.Item(0).Value
 
-            If e.ColumnIndex = 4 Then
+            If e.ColumnIndex = 5 Then
                 Dim t As C_TOOL = f.toolbase.GetByID(cptt)
 
                 t.GROUPE_TOOL = t.GROUPE_TOOL & "!" & f.ComboGroupe.Text & ";"

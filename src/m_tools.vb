@@ -413,7 +413,8 @@ Public Class C_TOOLS
     End Sub
 
     ''' <summary>
-    ''' Renames the list's token in every tool; an empty newname removes the tools from that list.
+    ''' Renames the list's token in every tool, and moves the tool's position entry "name:n;" to
+    ''' the new name; an empty newname removes the tools from that list and leaves their positions.
     ''' The list entry itself (TYPE_ELEMENT 1) is not changed here.
     ''' </summary>
     Sub renameListe(ByVal name As String, ByVal newname As String)
@@ -427,6 +428,11 @@ Public Class C_TOOLS
                 If newname = "" Then new_nom = ""
                 If MyObj.GROUPE_TOOL.IndexOf(ancien_nom) <> -1 Then
                     MyObj.GROUPE_TOOL = MyObj.GROUPE_TOOL.Replace(ancien_nom, new_nom)
+                    Dim pot As String = MyObj.recupPOT(name)
+                    If newname <> "" And pot <> "" Then
+                        MyObj.addPOT(newname, pot)
+                        MyObj.POT = (";" & MyObj.POT).Replace(";" & name & ":" & pot & ";", ";").Substring(1)
+                    End If
                 End If
             End If
 

@@ -28,7 +28,7 @@ Public Class RuleTests
     <Fact>
     Sub CatalogueLooksUpCountsRenamesAndRemoves()
         Dim base As New C_TOOLS
-        Dim a As C_TOOL = Outil("a", "!A;!B;")
+        Dim a As C_TOOL = Outil("a", "!A;!B;", "XA:3;A:1;B:2;")
         base.Add(a)
         base.Add(Outil("a", "!C;"))
         base.Add(Nothing)
@@ -42,8 +42,10 @@ Public Class RuleTests
         Assert.Equal(1, base.GetCountByName("A"))
         base.renameListe("A", "Z")
         Assert.Equal("!Z;!B;", a.GROUPE_TOOL)
+        Assert.Equal("XA:3;B:2;Z:1;", a.POT)
         base.renameListe("B", "")
         Assert.Equal("!Z;", a.GROUPE_TOOL)
+        Assert.Equal("XA:3;B:2;Z:1;", a.POT)
         base.Remove("a")
         Assert.Null(base.GetByID("a"))
         Assert.Equal(2, base.Count)
