@@ -23,10 +23,10 @@ Public Class SlotEditorTests
     End Class
 
     ''' <summary>Slot 1 of list M1, which holds one tool made in the main window.</summary>
-    Private Function Magasin(ByRef outil As C_TOOL) As FormMagasin
+    Private Function Magasin() As FormMagasin
         Dim f As FormP = StartP()
         AddList(f, "M1")
-        outil = AddTool(f, "Milling Cutters 10")
+        AddTool(f, "Milling Cutters 10")
         f.Close()
         Dim appelant As New FormMagasin(UserFile("listoftools\M1.lto"), 1)
         appelant.Show()
@@ -36,12 +36,11 @@ Public Class SlotEditorTests
 
     <Fact>
     Sub ShowsSlotAndWritesItBack()
-        Dim outil As C_TOOL = Nothing
-        Dim appelant As FormMagasin = Magasin(outil)
+        Dim appelant As FormMagasin = Magasin()
         Dim editeur As listetool = appelant.Controls.OfType(Of listetool).Single()
         Assert.Equal("T1", editeur.Numoutil.Text)
         Assert.Equal(" Milling Cutters 10", editeur.descriptionOutil.Text)
-        Assert.Equal(CDec(outil.Diametre), editeur.DiamOutil.Value)
+        Assert.Equal(10D, editeur.DiamOutil.Value)
         editeur.DiamOutil.Value = 16
         editeur.CommentaireOutil.Text = "neuf"
         editeur.Button1.PerformClick()
@@ -51,7 +50,7 @@ Public Class SlotEditorTests
 
     <Fact>
     Sub TurningHidesTeethDiameterAndLength()
-        Dim appelant As FormMagasin = Magasin(Nothing)
+        Dim appelant As FormMagasin = Magasin()
         Dim editeur As listetool = appelant.Controls.OfType(Of listetool).Single()
         Assert.True(editeur.NbDents.Visible)
         editeur.ModeTurn()
