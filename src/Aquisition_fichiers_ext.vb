@@ -156,6 +156,8 @@ Module Aquisition_fichiers_ext
         End Try
 
         img.Dispose()
+        source_gr.Dispose()
+        source_bm.Dispose()
 
     End Sub
 
@@ -199,6 +201,8 @@ Module Aquisition_fichiers_ext
 
         source_gr = Graphics.FromImage(source_bm)
         source_gr.DrawImage(img, 0, 0, width, height)
+        source_gr.Dispose()
+        img.Dispose()
 
         Return source_bm
     End Function

@@ -89,6 +89,7 @@ Public Class FormP
         Call ListeImage()
 
         'initialisation des variables du formulaire
+        Randomize()
         toolactive = New C_TOOL
         toolbase = OuvrirBASE() 'on ouvre la base
         MiseEnFormeGrille() 'on met en forme la grille
@@ -432,11 +433,13 @@ Public Class FormP
         If toolObj.TYPE_TOOL_MAT = 3 Then ChoixMat3.Checked = True
 
 
+        Dim ancienne As Image = tool_vue.Image
         If System.IO.File.Exists(UserFolder & "\images\" & toolactive.IMAGE_TOOL) Then
             tool_vue.Image = Image.FromFile((UserFolder & "\images\" & toolactive.IMAGE_TOOL).Replace("\", IO.Path.DirectorySeparatorChar))
         Else
             tool_vue.Image = Nothing
         End If
+        If ancienne IsNot Nothing Then ancienne.Dispose()
 
         modeDiaTour()
 
@@ -1448,7 +1451,7 @@ Public Class FormP
         e.Graphics.DrawLine(crayon_cadre, p.X + Marge_Com, m_ligne, p.X + Marge_Com, m_ligne + ((r + 1) * 40))
 
         Y_linea = Y_linea + 10 : p.Y = Y_linea
-
+        titre.Dispose() : texte.Dispose() : crayon_cadre.Dispose() : stylo_couleur.Dispose()
     End Sub
 
     Private Sub InfosSurLaDernièreVersionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfosSurLaDernièreVersionToolStripMenuItem.Click

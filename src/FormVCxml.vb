@@ -161,7 +161,7 @@ Public Class FormVCxml
 
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
         Dim index As Integer = listeVC.SelectedIndex
-        VC_table(index, 0) = Textnom.Text
+        If Textnom.Text <> traductionMatiere(VC_table(index, 0)) Then VC_table(index, 0) = Textnom.Text
         VC_table(index, 1) = TextVar1.Text
         VC_table(index, 2) = TextVar2.Text
         VC_table(index, 3) = TextVar3.Text

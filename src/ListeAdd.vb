@@ -58,6 +58,11 @@ Public Class ListeAdd
                 Me.LabelNomdeLaListe.Text = "Nome elenco:"
                 Me.BtnSuppToutesListes.Text = "Aggiungi alla lista"
                 Me.BtnAnnuler.Text = "Annullare"
+            Case "en-US"
+                Me.Text = "New tool list"
+                Me.LabelNomdeLaListe.Text = "List Name:"
+                Me.BtnSuppToutesListes.Text = "Add this list"
+                Me.BtnAnnuler.Text = "Cancel"
         End Select
     End Sub
 

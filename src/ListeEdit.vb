@@ -9,7 +9,7 @@ Public Class ListeEdit
     End Sub
 
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
-
+        If TextNomListe.Text = "" Then MsgBox("Aucun nom") : Exit Sub
 
         ' If the name is unchanged, nothing is renamed or saved and the dialog just closes.
         If listeactive.GROUPE_TOOL <> TextNomListe.Text Then

@@ -15,7 +15,7 @@ Public Class Options
             FileCopy(out, UserPath)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

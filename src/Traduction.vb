@@ -303,7 +303,7 @@ Module Traduction
             n = n.Replace("Bronze (high tensile)", "Bronze")
             n = n.Replace("Wood soft", "Bois tendre")
             n = n.Replace("Wood hard", "Bois dur")
-            n = n.Replace("Cuivre ", "Bois tendre")
+            n = n.Replace("Copper", "Cuivre")
             n = n.Replace("Shaping", "Fonte")
             n = n.Replace("Titanium alloys", "Titane")
         End If

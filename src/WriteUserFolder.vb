@@ -110,14 +110,15 @@ Module WriteUserFolder
                 FileClose(1)
                 WriteTexte = True
             Catch ex As Exception
+                FileClose(1)
                 MessagesErr = MessagesErr + "3: " + ex.Message + vbNewLine
             End Try
             ' application de secours 2
             Try
-                Dim sw As FileStream = File.Create(sFile)
-                Dim info As Byte() = New UTF8Encoding(True).GetBytes(texte)
-                sw.Write(info, 0, info.Length)
-                sw.Close()
+                Using sw As FileStream = File.Create(sFile)
+                    Dim info As Byte() = New UTF8Encoding(True).GetBytes(texte)
+                    sw.Write(info, 0, info.Length)
+                End Using
                 WriteTexte = True
             Catch ex As Exception
                 MessagesErr = MessagesErr + "1: " + ex.Message + vbNewLine

@@ -216,7 +216,7 @@ Public Class C_TOOL
                     If somme(k) <> "" Then
                         List_PROBE_ISO = somme(k).Split(":"c)
                         If List_PROBE_ISO(0) = list Then
-                            _POT = _POT.Replace(somme(k) & ";", "")
+                            _POT = (";" & _POT).Replace(";" & somme(k) & ";", ";").Substring(1)
 
                         End If
                     End If

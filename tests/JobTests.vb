@@ -96,6 +96,9 @@ Public Class JobTests
         f.BtnEditGroupe.PerformClick()
         Dim edition As ListeEdit = Fenetre(Of ListeEdit)()
         Assert.Equal("M1", edition.TextNomListe.Text)
+        edition.TextNomListe.Text = ""
+        Assert.Equal("Aucun nom", Answer(Sub() edition.BtnSave.PerformClick()))
+        Assert.Equal("!M1;", a.GROUPE_TOOL)
         edition.TextNomListe.Text = "M2"
         edition.BtnSave.PerformClick()
         Assert.Equal("!M2;", a.GROUPE_TOOL)
@@ -190,6 +193,18 @@ Public Class JobTests
         Assert.Equal("200", doc.SelectSingleNode("/data/vc[nom='Mild steel']/carbure_eb").InnerText)
         f.listeVC.SelectedItem = "Mild steel"
         Assert.Equal("6360", f.RotF.Text)
+        f.Close()
+
+        f = StartP("it-IT")
+        f.BtnVC.PerformClick()
+        table = Fenetre(Of FormVCxml)()
+        table.listeVC.SelectedItem = "Bronze (high tensile)"
+        Assert.Equal("Bronzo (high tensile)", table.Textnom.Text)
+        table.TextVar1.Text = "120"
+        table.BtnSave.PerformClick()
+        table.ButtonClose.PerformClick()
+        doc.Load(UserFile("datavc.xml"))
+        Assert.Equal("120", doc.SelectSingleNode("/data/vc[nom='Bronze (high tensile)']/carbure_eb").InnerText)
         f.Close()
     End Sub
 

@@ -21,6 +21,9 @@ Public Class RuleTests
         t.POT = "A:3;B:7;"
         t.addPOT("A", "5")
         Assert.Equal("B:7;A:5;", t.POT)
+        t.addPOT("XB", "7")
+        t.addPOT("B", "7")
+        Assert.Equal("A:5;XB:7;B:7;", t.POT)
         Assert.Equal("7", t.recupPOT("B"))
         Assert.Equal("", t.recupPOT("C"))
     End Sub
@@ -109,6 +112,7 @@ Public Class RuleTests
             LangageApplication = "fr-FR"
             Assert.Equal("Acier doux", traductionMatiere("Cast Iron (soft)"))
             Assert.Equal("Cast Iron", traductionMatiere("Cast Iron"))
+            Assert.Equal("Cuivre", traductionMatiere("Copper"))
             LangageApplication = "it-IT"
             Assert.Equal("Cast Acciaio (medium duro)", traductionMatiere("Cast Iron (medium hard)"))
             LangageApplication = "en-US"
