@@ -5,14 +5,14 @@ Module ModuleEnregistrerBASE
     ''' Writes every tool as one &lt;tool&gt; element and overwrites base_tool_cut.xml. An empty
     ''' list still writes an empty &lt;tools&gt; root, which OuvrirBASE reads back as no tools.
     ''' </summary>
-    Public Sub SauvegardeToBASE(ByVal LIE As C_TOOLS)
+    Public Sub SauvegardeToBASE(ByVal toolbase As C_TOOLS)
 
         Dim XmlDoc As New System.Xml.XmlDocument()
         XmlDoc.LoadXml("<tools></tools>")
         Dim XmlElt As System.Xml.XmlElement
 
-        For i = 0 To LIE.Count - 1
-            Dim b As C_TOOL = LIE.Item(i)
+        For i = 0 To toolbase.Count - 1
+            Dim b As C_TOOL = toolbase.Item(i)
             Dim outil As System.Xml.XmlElement = XmlDoc.CreateElement("tool")
 
             ' ID_STR must stay the first child. OuvrirBASE starts a new tool when it sees it, so a

@@ -14,50 +14,47 @@ Module ModuleOuvrirBASE
         Dim MTS As New C_TOOLS
         Dim mt As New C_TOOL
 
-        Dim i As Integer
-
-        i = -1
-        Dim Listerace As System.Xml.XmlNodeList
-        Listerace = doc.DocumentElement.GetElementsByTagName("tool")
-        For Each noderace As System.Xml.XmlNode In Listerace
-            For Each noeudhair As System.Xml.XmlNode In noderace.ChildNodes
-                If noeudhair.LocalName = "ID_STR" Then
+        Dim ListeTools As System.Xml.XmlNodeList
+        ListeTools = doc.DocumentElement.GetElementsByTagName("tool")
+        For Each noeudTool As System.Xml.XmlNode In ListeTools
+            For Each noeudChamp As System.Xml.XmlNode In noeudTool.ChildNodes
+                If noeudChamp.LocalName = "ID_STR" Then
                     mt = New C_TOOL
-                    mt.ID_STR = noeudhair.InnerText
+                    mt.ID_STR = noeudChamp.InnerText
                 End If
 
-                If noeudhair.LocalName = "NOM_TOOL" Then mt.NOM_TOOL = noeudhair.InnerText
+                If noeudChamp.LocalName = "NOM_TOOL" Then mt.NOM_TOOL = noeudChamp.InnerText
 
-                If noeudhair.LocalName = "GROUPE_TOOL" Then mt.GROUPE_TOOL = noeudhair.InnerText
+                If noeudChamp.LocalName = "GROUPE_TOOL" Then mt.GROUPE_TOOL = noeudChamp.InnerText
 
-                If noeudhair.LocalName = "TYPE_MACHINE" Then mt.TYPE_MACHINE = noeudhair.InnerText
+                If noeudChamp.LocalName = "TYPE_MACHINE" Then mt.TYPE_MACHINE = noeudChamp.InnerText
 
-                If noeudhair.LocalName = "TYPE_TOOL" Then mt.TYPE_TOOL = noeudhair.InnerText
-                If noeudhair.LocalName = "IMAGE_TOOL" Then mt.IMAGE_TOOL = noeudhair.InnerText
-                If noeudhair.LocalName = "TYPE_TOOL_MAT" Then mt.TYPE_TOOL_MAT = noeudhair.InnerText
+                If noeudChamp.LocalName = "TYPE_TOOL" Then mt.TYPE_TOOL = noeudChamp.InnerText
+                If noeudChamp.LocalName = "IMAGE_TOOL" Then mt.IMAGE_TOOL = noeudChamp.InnerText
+                If noeudChamp.LocalName = "TYPE_TOOL_MAT" Then mt.TYPE_TOOL_MAT = noeudChamp.InnerText
 
-                If noeudhair.LocalName = "TYPE_ELEMENT" Then mt.TYPE_ELEMENT = trouveval(noeudhair.InnerText)
+                If noeudChamp.LocalName = "TYPE_ELEMENT" Then mt.TYPE_ELEMENT = trouveval(noeudChamp.InnerText)
 
-                If noeudhair.LocalName = "AvanceParDent" Then mt.AvanceParDent = trouveval(noeudhair.InnerText)
-                If noeudhair.LocalName = "NbDents" Then mt.NbDents = trouveval(noeudhair.InnerText)
-                If noeudhair.LocalName = "Longeur" Then mt.Longeur = trouveval(noeudhair.InnerText)
-                If noeudhair.LocalName = "Diametre" Then mt.Diametre = trouveval(noeudhair.InnerText)
-                If noeudhair.LocalName = "Commentaire" Then mt.Commentaire = noeudhair.InnerText
+                If noeudChamp.LocalName = "AvanceParDent" Then mt.AvanceParDent = trouveval(noeudChamp.InnerText)
+                If noeudChamp.LocalName = "NbDents" Then mt.NbDents = trouveval(noeudChamp.InnerText)
+                If noeudChamp.LocalName = "Longeur" Then mt.Longeur = trouveval(noeudChamp.InnerText)
+                If noeudChamp.LocalName = "Diametre" Then mt.Diametre = trouveval(noeudChamp.InnerText)
+                If noeudChamp.LocalName = "Commentaire" Then mt.Commentaire = noeudChamp.InnerText
                 Try
-                    If noeudhair.LocalName = "DateAchat" Then mt.DateAchat = noeudhair.InnerText
+                    If noeudChamp.LocalName = "DateAchat" Then mt.DateAchat = noeudChamp.InnerText
                 Catch ex As Exception
 
                 End Try
                 Try
-                    If noeudhair.LocalName = "DatefinDeVie" Then mt.DatefinDeVie = noeudhair.InnerText
+                    If noeudChamp.LocalName = "DatefinDeVie" Then mt.DatefinDeVie = noeudChamp.InnerText
                 Catch ex As Exception
 
                 End Try
                
 
-                If noeudhair.LocalName = "POT" Then mt.POT = noeudhair.InnerText
+                If noeudChamp.LocalName = "POT" Then mt.POT = noeudChamp.InnerText
                 ' Tools are collected only on endobj, so a record without it is dropped.
-                If noeudhair.LocalName = "endobj" Then
+                If noeudChamp.LocalName = "endobj" Then
                     ' Marks the tool as loaded from the file rather than newly created.
                     mt.iscreate = False
                     MTS.Add(mt)
