@@ -520,7 +520,7 @@ Public Class FormP
         toolactive = New C_TOOL
         toolactive.iscreate = True
         toolactive.NOM_TOOL = ChoixTitre.Text
-        toolactive.TYPE_ELEMENT = 0
+        toolactive.TYPE_ELEMENT = etypeelement.TOOL
 
         chargeTool(toolactive)
 
@@ -641,7 +641,7 @@ Public Class FormP
             For t As Integer = 0 To toolbase.Count - 1
 
                 With toolbase(t)
-                    If .TYPE_ELEMENT = 0 Then
+                    If .TYPE_ELEMENT = etypeelement.TOOL Then
                         Dim row() As String = toolbase(t).toRow
                         DataGridTools.Rows.Add(row)
                     End If
@@ -663,7 +663,7 @@ Public Class FormP
 
                     With toolbase(t)
 
-                        If .TYPE_ELEMENT = 0 Then
+                        If .TYPE_ELEMENT = etypeelement.TOOL Then
 
 
                             ' A tool belongs to a list when GROUPE_TOOL holds "!name;", the same
@@ -1394,7 +1394,7 @@ Public Class FormP
 
                     With toolbase(t)
 
-                        If .TYPE_ELEMENT = 0 Then
+                        If .TYPE_ELEMENT = etypeelement.TOOL Then
 
 
                             If .GROUPE_TOOL.IndexOf("!" & ComboGroupe.Text & ";") <> -1 Then '  gestion des outils ; présence dans cette liste

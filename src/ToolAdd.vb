@@ -75,7 +75,7 @@ Public Class ToolAdd
         DataGridTools.Rows.Clear()
         For i = 0 To f.toolbase.Count - 1
             Dim t As C_TOOL = f.toolbase(i)
-            If t.TYPE_ELEMENT = 0 Then
+            If t.TYPE_ELEMENT = etypeelement.TOOL Then
                 ' Groups are stored as "!name;" entries, so the delimiters stop one name matching
                 ' inside another. For example "!A;!B;" with active group B gives 3, and the tool
                 ' is left out.

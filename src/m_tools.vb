@@ -208,15 +208,15 @@ Public Class C_TOOL
     Public Sub addPOT(ByVal list As String, ByVal num As String)
         If Not _POT Is Nothing Then
             If _POT.IndexOf(";") <> -1 Then
-                Dim somme() As String = _POT.Split(";"c)
-                Dim List_PROBE_ISO() As String
+                Dim entrees() As String = _POT.Split(";"c)
+                Dim entree() As String
                 Dim k As Integer
-                For k = 0 To somme.Length - 1
+                For k = 0 To entrees.Length - 1
 
-                    If somme(k) <> "" Then
-                        List_PROBE_ISO = somme(k).Split(":"c)
-                        If List_PROBE_ISO(0) = list Then
-                            _POT = (";" & _POT).Replace(";" & somme(k) & ";", ";").Substring(1)
+                    If entrees(k) <> "" Then
+                        entree = entrees(k).Split(":"c)
+                        If entree(0) = list Then
+                            _POT = (";" & _POT).Replace(";" & entrees(k) & ";", ";").Substring(1)
 
                         End If
                     End If
@@ -233,15 +233,15 @@ Public Class C_TOOL
     Public Function recupPOT(ByVal list As String) As String
         If Not _POT Is Nothing Then
             If _POT.IndexOf(";") <> -1 Then
-                Dim somme() As String = _POT.Split(";"c)
-                Dim List_PROBE_ISO() As String
+                Dim entrees() As String = _POT.Split(";"c)
+                Dim entree() As String
                 Dim k As Integer
-                For k = 0 To somme.Length - 1
+                For k = 0 To entrees.Length - 1
 
-                    If somme(k) <> "" Then
-                        List_PROBE_ISO = somme(k).Split(":"c)
-                        If List_PROBE_ISO(0) = list Then
-                            Return List_PROBE_ISO(1)
+                    If entrees(k) <> "" Then
+                        entree = entrees(k).Split(":"c)
+                        If entree(0) = list Then
+                            Return entree(1)
                         End If
                     End If
 
@@ -349,7 +349,7 @@ Public Class C_TOOLS
         GetByID = Nothing
         For indice = 0 To _CParams.Count - 1
             MyObj = CType(_CParams.Item(indice), C_TOOL)
-            If MyObj.TYPE_ELEMENT = 0 Then
+            If MyObj.TYPE_ELEMENT = etypeelement.TOOL Then
                 If MyObj.ID_STR = ID_STR Then
 
                     GetByID = MyObj
@@ -386,7 +386,7 @@ Public Class C_TOOLS
         GetCountByName = 0
         For indice = 0 To _CParams.Count - 1
             MyObj = CType(_CParams.Item(indice), C_TOOL)
-            If MyObj.TYPE_ELEMENT = 0 Then
+            If MyObj.TYPE_ELEMENT = etypeelement.TOOL Then
                 If MyObj.GROUPE_TOOL.IndexOf("!" & name & ";") <> -1 Then
                     GetCountByName += 1
                 End If
@@ -422,7 +422,7 @@ Public Class C_TOOLS
 
         For indice = 0 To _CParams.Count - 1
             Dim MyObj As C_TOOL = CType(_CParams.Item(indice), C_TOOL)
-            If MyObj.TYPE_ELEMENT = 0 Then
+            If MyObj.TYPE_ELEMENT = etypeelement.TOOL Then
                 Dim ancien_nom As String = "!" & name & ";"
                 Dim new_nom As String = "!" & newname & ";"
                 If newname = "" Then new_nom = ""
