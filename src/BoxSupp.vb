@@ -16,10 +16,10 @@ Public Class BoxSupp
     Private Sub BtnSuppListe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuppListe.Click
         Dim list_current As String
         list_current = f.ComboGroupe.Text
-        Dim varc_max As C_TOOL = f.toolbase.GetByID(id_str)
+        Dim outil As C_TOOL = f.toolbase.GetByID(id_str)
         ' List membership is stored as "!name;" tokens, so "!A;!B;" with list B selected becomes
         ' "!A;". The tool stays in the base.
-        varc_max.GROUPE_TOOL = varc_max.GROUPE_TOOL.Replace("!" + list_current + ";", "")
+        outil.GROUPE_TOOL = outil.GROUPE_TOOL.Replace("!" + list_current + ";", "")
         f.DataGridToolsCharge()
         f.noedit()
         ' The grid and edit state are refreshed before both the base and the current list are

@@ -1113,8 +1113,8 @@ Public Class FormP
         ' combo index in chargelistVc lines up with the table row.
         Dim c As Integer = -1
 
-        Dim xnListMoniteur As XmlNodeList = xmlDoc.DocumentElement.GetElementsByTagName("vc")
-        For Each xwn As XmlNode In xnListMoniteur
+        Dim xnListVc As XmlNodeList = xmlDoc.DocumentElement.GetElementsByTagName("vc")
+        For Each xwn As XmlNode In xnListVc
 
             For Each xn As XmlNode In xwn.ChildNodes
 
@@ -1535,9 +1535,9 @@ Public Class FormP
     End Sub
 
     Private Sub LangagesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LangagesToolStripMenuItem.Click
-        Dim FormP As FormGlobalization
-        FormP = New FormGlobalization(Me)
-        FormP.Show()
+        Dim fenetreLangue As FormGlobalization
+        fenetreLangue = New FormGlobalization(Me)
+        fenetreLangue.Show()
     End Sub
 
     ''' <summary>

@@ -82,55 +82,55 @@ Public Class FormVCxml
 
     End Sub
     Public Sub save_data_vc(ByVal s As String)
-        Dim fichierxml2 As New XmlDocument
+        Dim fichierxml As New XmlDocument
         ' The file is rebuilt from VC_table alone, so anything in the old file other than these
         ' six fields is not kept.
-        fichierxml2.LoadXml("<data></data>")
+        fichierxml.LoadXml("<data></data>")
 
         For index As Int16 = 0 To 99
             ' Rows with an empty name are left out of the file.
             If (VC_table(index, 0)) <> "" Then
 
-                Dim noeudvc As XmlElement = fichierxml2.CreateElement("vc")
+                Dim noeudvc As XmlElement = fichierxml.CreateElement("vc")
 
                 'champs nom matière
-                Dim noeudchampsNom As XmlNode = fichierxml2.CreateElement("nom")
+                Dim noeudchampsNom As XmlNode = fichierxml.CreateElement("nom")
                 noeudchampsNom.InnerText = VC_table(index, 0)
                 noeudvc.AppendChild(noeudchampsNom)
 
                 'champs carbure eb matière
-                Dim noeudchampsCar_eb As XmlNode = fichierxml2.CreateElement("carbure_eb")
+                Dim noeudchampsCar_eb As XmlNode = fichierxml.CreateElement("carbure_eb")
                 noeudchampsCar_eb.InnerText = VC_table(index, 1)
                 noeudvc.AppendChild(noeudchampsCar_eb)
 
                 'champs carbure fi matière
-                Dim noeudchampsCar_fi As XmlNode = fichierxml2.CreateElement("carbure_fi")
+                Dim noeudchampsCar_fi As XmlNode = fichierxml.CreateElement("carbure_fi")
                 noeudchampsCar_fi.InnerText = VC_table(index, 2)
                 noeudvc.AppendChild(noeudchampsCar_fi)
 
                 'champs ARS eb matière
-                Dim noeudchampsars_eb As XmlNode = fichierxml2.CreateElement("ars_eb")
+                Dim noeudchampsars_eb As XmlNode = fichierxml.CreateElement("ars_eb")
                 noeudchampsars_eb.InnerText = VC_table(index, 3)
                 noeudvc.AppendChild(noeudchampsars_eb)
 
                 'champs ARS fi matière
-                Dim noeudchampsars_fi As XmlNode = fichierxml2.CreateElement("ars_fi")
+                Dim noeudchampsars_fi As XmlNode = fichierxml.CreateElement("ars_fi")
                 noeudchampsars_fi.InnerText = VC_table(index, 4)
                 noeudvc.AppendChild(noeudchampsars_fi)
                 'ajout du 06/05/2013
                 'champs densite fi matière
-                Dim noeudchampsdensite_fi As XmlNode = fichierxml2.CreateElement("densite")
+                Dim noeudchampsdensite_fi As XmlNode = fichierxml.CreateElement("densite")
                 noeudchampsdensite_fi.InnerText = VC_table(index, 5)
                 noeudvc.AppendChild(noeudchampsdensite_fi)
 
-                fichierxml2.DocumentElement.AppendChild(noeudvc)
+                fichierxml.DocumentElement.AppendChild(noeudvc)
 
             End If
 
         Next index
 
 
-        fichierxml2.Save(s)
+        fichierxml.Save(s)
     End Sub
     Private Sub FormVCxml_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' The calling form reloads from the file so it sees what was saved here.

@@ -10,17 +10,17 @@ Public Class ListeAdd
     End Sub
 
     Private Sub BtnSuppToutesListes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuppToutesListes.Click
-        Dim record_supp As C_TOOL
+        Dim nouvelleListe As C_TOOL
         If Me.TextNomListe.Text = "" Then
             MsgBox("Aucun nom")
         Else
-            record_supp = New C_TOOL
-            record_supp.GROUPE_TOOL = Me.TextNomListe.Text
-            record_supp.TYPE_ELEMENT = 1
-            record_supp.TYPE_TOOL = ""
-            record_supp.NOM_TOOL = ""
-            record_supp.ID_STR += "LISTE" & CInt(Rnd() * 5000)  'creation d'un Id_str
-            f.toolbase.Add(record_supp)
+            nouvelleListe = New C_TOOL
+            nouvelleListe.GROUPE_TOOL = Me.TextNomListe.Text
+            nouvelleListe.TYPE_ELEMENT = 1
+            nouvelleListe.TYPE_TOOL = ""
+            nouvelleListe.NOM_TOOL = ""
+            nouvelleListe.ID_STR += "LISTE" & CInt(Rnd() * 5000)  'creation d'un Id_str
+            f.toolbase.Add(nouvelleListe)
             f.ChargeListes()
             f.ComboGroupe.Text = Me.TextNomListe.Text
             Me.Close()
@@ -31,7 +31,7 @@ Public Class ListeAdd
         Me.Close()
     End Sub
 
-    Private Sub BoxSupp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ListeAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '---------------------------------------------------------------------------------
         'traduction des textes suivant la langue

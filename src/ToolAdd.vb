@@ -98,12 +98,12 @@ Public Class ToolAdd
 
 
     Private Sub DataGridTools_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridTools.CellClick
-        Dim iii As Integer = e.RowIndex
-        If Not (iii = -1) Then
-            Dim cptt As String = DataGridTools.Rows(iii).Cells.Item(0).Value
+        Dim irow As Integer = e.RowIndex
+        If Not (irow = -1) Then
+            Dim id As String = DataGridTools.Rows(irow).Cells.Item(0).Value
 
             If e.ColumnIndex = 5 Then
-                Dim t As C_TOOL = f.toolbase.GetByID(cptt)
+                Dim t As C_TOOL = f.toolbase.GetByID(id)
 
                 t.GROUPE_TOOL = t.GROUPE_TOOL & "!" & f.ComboGroupe.Text & ";"
                 t.addPOT(f.ComboGroupe.Text, f.toolbase.GetCountByName(f.ComboGroupe.Text).ToString)
