@@ -107,8 +107,8 @@ Partial Class FormP
         Me.LangagesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AideToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Cmenu = New System.Windows.Forms.Label()
-        Me.Printdevis = New System.Drawing.Printing.PrintDocument()
-        Me.PrintPreview3 = New System.Windows.Forms.PrintPreviewDialog()
+        Me.PrintListe = New System.Drawing.Printing.PrintDocument()
+        Me.PrintPreviewListe = New System.Windows.Forms.PrintPreviewDialog()
         Me.LabelMODEDEMO = New System.Windows.Forms.Label()
         Me.Helpcnc = New System.Windows.Forms.HelpProvider()
         Me.TimerVC = New System.Windows.Forms.Timer(Me.components)
@@ -1004,18 +1004,18 @@ Partial Class FormP
         Me.Cmenu.Text = "Menu"
         Me.Cmenu.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Printdevis
+        'PrintListe
         '
         '
-        'PrintPreview3
+        'PrintPreviewListe
         '
-        Me.PrintPreview3.AutoScrollMargin = New System.Drawing.Size(0, 0)
-        Me.PrintPreview3.AutoScrollMinSize = New System.Drawing.Size(0, 0)
-        Me.PrintPreview3.ClientSize = New System.Drawing.Size(400, 300)
-        Me.PrintPreview3.Enabled = True
-        Me.PrintPreview3.Icon = CType(resources.GetObject("PrintPreview3.Icon"), System.Drawing.Icon)
-        Me.PrintPreview3.Name = "PrintPreview3"
-        Me.PrintPreview3.Visible = False
+        Me.PrintPreviewListe.AutoScrollMargin = New System.Drawing.Size(0, 0)
+        Me.PrintPreviewListe.AutoScrollMinSize = New System.Drawing.Size(0, 0)
+        Me.PrintPreviewListe.ClientSize = New System.Drawing.Size(400, 300)
+        Me.PrintPreviewListe.Enabled = True
+        Me.PrintPreviewListe.Icon = CType(resources.GetObject("PrintPreviewListe.Icon"), System.Drawing.Icon)
+        Me.PrintPreviewListe.Name = "PrintPreviewListe"
+        Me.PrintPreviewListe.Visible = False
         '
         'LabelMODEDEMO
         '
@@ -1159,8 +1159,8 @@ Partial Class FormP
     Friend WithEvents Cmenu As System.Windows.Forms.Label
     Friend WithEvents ImprimerCetteListeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DébloquerLeLogicielToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Printdevis As System.Drawing.Printing.PrintDocument
-    Friend WithEvents PrintPreview3 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PrintListe As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewListe As System.Windows.Forms.PrintPreviewDialog
     Friend WithEvents LabelMODEDEMO As System.Windows.Forms.Label
     Friend WithEvents InfosSurLaDernièreVersionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Labelversion As System.Windows.Forms.Label

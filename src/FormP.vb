@@ -529,7 +529,7 @@ Public Class FormP
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSaveTool.Click
+    Private Sub BtnSaveTool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSaveTool.Click
 
         Ntool.Visible = False
         Mtool.Visible = True
@@ -955,7 +955,7 @@ Public Class FormP
         End Try
     End Sub
 
-    Private Sub GroupBox1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupBoxMatiereTool.MouseHover
+    Private Sub GroupBoxMatiereTool_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupBoxMatiereTool.MouseHover
         ComboImages.Visible = False
     End Sub
 
@@ -1315,9 +1315,9 @@ Public Class FormP
 
         If ComboGroupe.SelectedIndex > 0 Then
 
-            PrintPreview3.WindowState = FormWindowState.Maximized
-            PrintPreview3.Document = Printdevis
-            PrintPreview3.ShowDialog()
+            PrintPreviewListe.WindowState = FormWindowState.Maximized
+            PrintPreviewListe.Document = PrintListe
+            PrintPreviewListe.ShowDialog()
 
         Else
             MsgBox(selectListe)
@@ -1329,7 +1329,7 @@ Public Class FormP
     ''' Draws the selected list as a table, one 40-pixel row per tool, in the same position order as
     ''' the grid. HasMorePages is never set, so everything is drawn on one page.
     ''' </summary>
-    Private Sub Printdevis_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Printdevis.PrintPage
+    Private Sub PrintListe_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintListe.PrintPage
 
         Dim r As Short   'variable pour stocker le nombre de lignes imprimées
         Dim titre As New Font(FontFamily.GenericSerif, 22, FontStyle.Underline, GraphicsUnit.Pixel)

@@ -138,7 +138,7 @@ Public Class FormVCxml
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormVCxml_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The table must be loaded before the list is built from it.
         charge_data_vc(UserFolder + "\datavc.xml")
         chargelistVc()
@@ -173,7 +173,7 @@ Public Class FormVCxml
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClose.Click
+    Private Sub ButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClose.Click
         Me.Close()
     End Sub
     Public Sub traduction()

@@ -21,7 +21,7 @@ Partial Class ListeAdd
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ListeAdd))
         Me.LabelNomdeLaListe = New System.Windows.Forms.Label()
-        Me.BtnSuppToutesListes = New System.Windows.Forms.Button()
+        Me.BtnAjouterListe = New System.Windows.Forms.Button()
         Me.BtnAnnuler = New System.Windows.Forms.Button()
         Me.TextNomListe = New System.Windows.Forms.TextBox()
         Me.SuspendLayout()
@@ -35,14 +35,14 @@ Partial Class ListeAdd
         Me.LabelNomdeLaListe.Text = "Nom de la liste :"
         Me.LabelNomdeLaListe.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'BtnSuppToutesListes
+        'BtnAjouterListe
         '
-        Me.BtnSuppToutesListes.Location = New System.Drawing.Point(184, 44)
-        Me.BtnSuppToutesListes.Name = "BtnSuppToutesListes"
-        Me.BtnSuppToutesListes.Size = New System.Drawing.Size(130, 23)
-        Me.BtnSuppToutesListes.TabIndex = 2
-        Me.BtnSuppToutesListes.Text = "Ajouter cette liste"
-        Me.BtnSuppToutesListes.UseVisualStyleBackColor = True
+        Me.BtnAjouterListe.Location = New System.Drawing.Point(184, 44)
+        Me.BtnAjouterListe.Name = "BtnAjouterListe"
+        Me.BtnAjouterListe.Size = New System.Drawing.Size(130, 23)
+        Me.BtnAjouterListe.TabIndex = 2
+        Me.BtnAjouterListe.Text = "Ajouter cette liste"
+        Me.BtnAjouterListe.UseVisualStyleBackColor = True
         '
         'BtnAnnuler
         '
@@ -67,7 +67,7 @@ Partial Class ListeAdd
         Me.ClientSize = New System.Drawing.Size(323, 76)
         Me.Controls.Add(Me.TextNomListe)
         Me.Controls.Add(Me.BtnAnnuler)
-        Me.Controls.Add(Me.BtnSuppToutesListes)
+        Me.Controls.Add(Me.BtnAjouterListe)
         Me.Controls.Add(Me.LabelNomdeLaListe)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -82,7 +82,7 @@ Partial Class ListeAdd
 
     End Sub
     Friend WithEvents LabelNomdeLaListe As System.Windows.Forms.Label
-    Friend WithEvents BtnSuppToutesListes As System.Windows.Forms.Button
+    Friend WithEvents BtnAjouterListe As System.Windows.Forms.Button
     Friend WithEvents BtnAnnuler As System.Windows.Forms.Button
     Friend WithEvents TextNomListe As System.Windows.Forms.TextBox
 End Class

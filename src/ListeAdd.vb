@@ -9,7 +9,7 @@ Public Class ListeAdd
         ' Ajoutez une initialisation quelconque après l'appel InitializeComponent().
     End Sub
 
-    Private Sub BtnSuppToutesListes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSuppToutesListes.Click
+    Private Sub BtnAjouterListe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAjouterListe.Click
         Dim nouvelleListe As C_TOOL
         If Me.TextNomListe.Text = "" Then
             MsgBox("Aucun nom")
@@ -51,17 +51,17 @@ Public Class ListeAdd
             Case "base"
                 Me.Text = "Nouvelle liste d'outils"
                 Me.LabelNomdeLaListe.Text = "Nom de la liste :"
-                Me.BtnSuppToutesListes.Text = "Ajouter cette liste"
+                Me.BtnAjouterListe.Text = "Ajouter cette liste"
                 Me.BtnAnnuler.Text = "Annuler"
             Case "it-IT"
                 Me.Text = "Nuovo elenco di utensili da taglio"
                 Me.LabelNomdeLaListe.Text = "Nome elenco:"
-                Me.BtnSuppToutesListes.Text = "Aggiungi alla lista"
+                Me.BtnAjouterListe.Text = "Aggiungi alla lista"
                 Me.BtnAnnuler.Text = "Annullare"
             Case "en-US"
                 Me.Text = "New tool list"
                 Me.LabelNomdeLaListe.Text = "List Name:"
-                Me.BtnSuppToutesListes.Text = "Add this list"
+                Me.BtnAjouterListe.Text = "Add this list"
                 Me.BtnAnnuler.Text = "Cancel"
         End Select
     End Sub

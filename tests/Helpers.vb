@@ -107,7 +107,7 @@ Module Helpers
         f.BtnAddGroupe.PerformClick()
         Dim dialogue As ListeAdd = Fenetre(Of ListeAdd)()
         dialogue.TextNomListe.Text = nom
-        dialogue.BtnSuppToutesListes.PerformClick()
+        dialogue.BtnAjouterListe.PerformClick()
     End Sub
 
     ''' <summary>The .lto export of a list.</summary>

@@ -75,7 +75,7 @@ Public Class JobTests
         Assert.Equal("M1", f.ComboGroupe.SelectedItem)
         f.BtnAddGroupe.PerformClick()
         Dim dialogue As ListeAdd = Fenetre(Of ListeAdd)()
-        Assert.Equal("Aucun nom", Answer(Sub() dialogue.BtnSuppToutesListes.PerformClick()))
+        Assert.Equal("Aucun nom", Answer(Sub() dialogue.BtnAjouterListe.PerformClick()))
         Assert.Equal(2, f.ComboGroupe.Items.Count)
         dialogue.Close()
         For i As Integer = 2 To 5

@@ -18,12 +18,12 @@ Public Class PrintTests
         f.DataGridTools.Rows(0).Cells(1).Value = "3"
         Dim dossier As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim avant As Date = Date.Now.AddSeconds(-1)
-        f.Printdevis.DefaultPageSettings.Landscape = True
+        f.PrintListe.DefaultPageSettings.Landscape = True
         Answer(Sub() f.ImprimerCetteListeToolStripMenuItem.PerformClick())
         ' The print button of the preview; under Mono the preview can leave its own controller on the
         ' document, so the standard one is set back.
-        f.Printdevis.PrintController = New Drawing.Printing.StandardPrintController()
-        f.Printdevis.Print()
+        f.PrintListe.PrintController = New Drawing.Printing.StandardPrintController()
+        f.PrintListe.Print()
         f.Close()
         Dim page As String = ""
         For i As Integer = 1 To 60
