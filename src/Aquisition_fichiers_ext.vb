@@ -174,12 +174,6 @@ Module Aquisition_fichiers_ext
         Dim source_gr As Graphics
 
         Dim img As Image = Image.FromFile(FileSource.Replace("\", IO.Path.DirectorySeparatorChar))
-        ' Set up an EncoderParameters object to specify
-        ' the JPEG image quality.
-        Dim params As New EncoderParameters(1)
-        params.Param(0) = New EncoderParameter(Encoder.Quality, 100)
-
-        Dim JpegEI As ImageCodecInfo = GetEncoderInfo("image/jpeg")
         Dim scale As Single
         Dim width As Integer = img.Width
         Dim height As Integer = img.Height
@@ -226,7 +220,6 @@ Module Aquisition_fichiers_ext
         Dim entries() As String
         Dim entry As String
         Dim entriesName As String
-        Dim message1 As String
 
         entries = Directory.GetFileSystemEntries(WriteUserFolder.UserFolder & "\images")
 
@@ -238,8 +231,6 @@ Module Aquisition_fichiers_ext
 
             If IO.File.Exists(entry) And entriesName.IndexOf(".jpg") <> -1 And imgsupp.IndexOf(entry) <> -1 Then
 
-                message1 = entriesName
-
                 Try
                     IO.File.Delete(entry)
                 Catch ex As Exception
@@ -249,8 +240,6 @@ Module Aquisition_fichiers_ext
                 Catch ex As Exception
 
                 End Try
-            Else
-
             End If
 
         Next

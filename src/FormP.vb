@@ -78,7 +78,7 @@ Public Class FormP
         verif_licence()
 
         'Traduction des fenetres
-        traductFormP(Me)
+        TraductFormP(Me)
         LoadTitresTools(Me)
 
         'delete des images temp
@@ -807,8 +807,7 @@ Public Class FormP
                 str = Replace(str, "\", "")
 
                 If IO.File.Exists(lstrfiles) And str.IndexOf(".jpg") <> -1 Then
-                    Dim nom As String = str
-                    ComboImages.Items.Add(nom)
+                    ComboImages.Items.Add(str)
 
                 End If
             Next
@@ -1347,10 +1346,6 @@ Public Class FormP
 
         Dim m_ligne As Short = 160
 
-        '--------------------------------------------------------------------------------------------------
-        Dim Date_du_jour As String
-        Date_du_jour = DateTime.Today
-        '--------------------------------------------------------------------------------------------------
         Dim X_linea, Y_linea As Single
 
 

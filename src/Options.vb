@@ -3,16 +3,9 @@ Public Class Options
     Private Sub BtnReInitCV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReInitCV.Click
         Try
 
-            Dim out As String
-
-            Dim path As String
-            path = Application.StartupPath
-            out = path & "\datavc.xml"
-            Dim UserPath As String
-            UserPath = WriteUserFolder.UserFolder & "\datavc.xml"
             ' Overwrites the user's datavc.xml with the copy shipped next to the executable, so
             ' every stored cutting speed returns to the default.
-            FileCopy(out, UserPath)
+            FileCopy(Application.StartupPath & "\datavc.xml", WriteUserFolder.UserFolder & "\datavc.xml")
 
         Catch ex As Exception
             MsgBox(ex.Message)

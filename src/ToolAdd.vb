@@ -1,5 +1,3 @@
-Imports System.Windows
-
 Public Class ToolAdd
     Friend f As FormP
     Friend listeactive As C_TOOL
@@ -79,8 +77,7 @@ Public Class ToolAdd
                 ' Groups are stored as "!name;" entries, so the delimiters stop one name matching
                 ' inside another. For example "!A;!B;" with active group B gives 3, and the tool
                 ' is left out.
-                Dim gg As Integer = t.GROUPE_TOOL.IndexOf("!" & listeactive.GROUPE_TOOL & ";")
-                If gg = -1 Then
+                If t.GROUPE_TOOL.IndexOf("!" & listeactive.GROUPE_TOOL & ";") = -1 Then
                     Dim txt() As String
                     txt = t.toRow
                     DataGridTools.Rows.Add(txt)

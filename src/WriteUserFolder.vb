@@ -17,20 +17,15 @@ Module WriteUserFolder
     ''' </summary>
     Public Sub InitialisePathUser()
         CreatePathUser()
-        Dim attente As Boolean = False
         Try
             Dim MyDocumentsFolder As String = Environment.GetEnvironmentVariable("ALLUSERSPROFILE")
             MyDocumentsFolder = MyDocumentsFolder + "\VeltaVo\TOOL CUT MANAGER"
             If Directory.Exists(MyDocumentsFolder) Then
                 UserFolder = MyDocumentsFolder
-                attente = True
             End If
         Catch ex As Exception
             UserFolder = ""
         End Try
-        If attente Then
-    
-        End If
     End Sub
 
     ''' <summary>
@@ -100,9 +95,7 @@ Module WriteUserFolder
             MessagesErr = MessagesErr + "2: " + ex.Message + vbNewLine
         End Try
 
-        If WriteTexte = True Then
-            WriteTexte = True
-        Else
+        If WriteTexte = False Then
             ' application de secours
             Try
                 FileOpen(1, sFile, OpenMode.Output)
@@ -123,31 +116,25 @@ Module WriteUserFolder
             Catch ex As Exception
                 MessagesErr = MessagesErr + "1: " + ex.Message + vbNewLine
             End Try
-
-            If WriteTexte = True Then
-                WriteTexte = True
-            End If
         End If
 
     End Function
     Private Sub CopieRepertoire(ByVal FolderBase As String, ByVal FolderDest As String)
-        Dim fileName, chemin, fichier As String
+        Dim chemin, fichier As String
 
         ' A missing source folder throws here and the error is ignored, leaving the destination as
         ' it was.
         Try
-            fileName = FolderBase
-            Dim files() As String = Directory.GetFileSystemEntries(fileName)
+            Dim files() As String = Directory.GetFileSystemEntries(FolderBase)
             For Each chemin In files
                 ' Strips the folder prefix and separators to leave the bare name, for example base
                 ' "C:\app\images" and entry "C:\app\images\a.jpg" give "a.jpg".
-                fichier = Mid(chemin, Len(fileName) + 1)
+                fichier = Mid(chemin, Len(FolderBase) + 1)
                 fichier = Replace(fichier, "\", "")
                 ' Subfolders are skipped. The match is case-sensitive and can fall anywhere in the
                 ' name, so "A.JPG" is skipped and "b.xml.old" is copied.
                 If File.Exists(chemin) = True And (fichier.IndexOf(".xml") <> -1 Or fichier.IndexOf(".html") <> -1 Or fichier.IndexOf(".jpg") <> -1 Or fichier.IndexOf(".css") <> -1) Then
                     CopieFileExecute(chemin, FolderDest + "\" + fichier)
-                Else
                 End If
 
             Next
@@ -169,17 +156,15 @@ Module WriteUserFolder
     End Sub
 
     Private Sub CompleteRepertoire(ByVal FolderBase As String, ByVal FolderDest As String)
-        Dim fileName, chemin, fichier As String
+        Dim chemin, fichier As String
 
         Try
-            fileName = FolderBase
-            Dim files() As String = Directory.GetFileSystemEntries(fileName)
+            Dim files() As String = Directory.GetFileSystemEntries(FolderBase)
             For Each chemin In files
-                fichier = Mid(chemin, Len(fileName) + 1)
+                fichier = Mid(chemin, Len(FolderBase) + 1)
                 fichier = Replace(fichier, "\", "")
                 If File.Exists(chemin) = True And (fichier.IndexOf(".xml") <> -1 Or fichier.IndexOf(".jpg") <> -1 Or fichier.IndexOf(".html") <> -1 Or fichier.IndexOf(".css") <> -1) Then
                     CopieFileExecute(chemin, FolderDest + "\" + fichier)
-                Else
                 End If
             Next
         Catch ex As Exception
