@@ -115,8 +115,8 @@ Module Aquisition_fichiers_ext
     ''' </summary>
     Public Sub SimplifieImageToIE(ByVal FileSource As String, ByVal FileImg As String)
         ' Load the image to simplify.
-        Dim source_bm As Bitmap
-        Dim source_gr As Graphics
+        Dim result_bm As Bitmap
+        Dim result_gr As Graphics
         Dim img As Image = Image.FromFile(FileSource)
         ' Set up an EncoderParameters object to specify
         ' the JPEG image quality.
@@ -143,21 +143,21 @@ Module Aquisition_fichiers_ext
 
 
         ' create a bitmap to hold the result
-        source_bm = New Bitmap(width, height)
+        result_bm = New Bitmap(width, height)
 
-        source_gr = Graphics.FromImage(source_bm)
-        source_gr.DrawImage(img, 0, 0, width, height)
+        result_gr = Graphics.FromImage(result_bm)
+        result_gr.DrawImage(img, 0, 0, width, height)
 
 
         ' Save the image.
         Try
-            source_bm.Save(FileImg.Replace("\", IO.Path.DirectorySeparatorChar), JpegEI, params)
+            result_bm.Save(FileImg.Replace("\", IO.Path.DirectorySeparatorChar), JpegEI, params)
         Catch ex As Exception
         End Try
 
         img.Dispose()
-        source_gr.Dispose()
-        source_bm.Dispose()
+        result_gr.Dispose()
+        result_bm.Dispose()
 
     End Sub
 
@@ -170,8 +170,8 @@ Module Aquisition_fichiers_ext
         If Not System.IO.File.Exists(FileSource) Then
             FileSource = WriteUserFolder.UserFolder & "\images\z_notool.jpg"
         End If
-        Dim source_bm As Bitmap
-        Dim source_gr As Graphics
+        Dim result_bm As Bitmap
+        Dim result_gr As Graphics
 
         Dim img As Image = Image.FromFile(FileSource.Replace("\", IO.Path.DirectorySeparatorChar))
         Dim scale As Single
@@ -191,14 +191,14 @@ Module Aquisition_fichiers_ext
 
 
         ' create a bitmap to hold the result
-        source_bm = New Bitmap(width, height)
+        result_bm = New Bitmap(width, height)
 
-        source_gr = Graphics.FromImage(source_bm)
-        source_gr.DrawImage(img, 0, 0, width, height)
-        source_gr.Dispose()
+        result_gr = Graphics.FromImage(result_bm)
+        result_gr.DrawImage(img, 0, 0, width, height)
+        result_gr.Dispose()
         img.Dispose()
 
-        Return source_bm
+        Return result_bm
     End Function
 
     Private Function GetEncoderInfo(ByVal mimeType As String) As ImageCodecInfo

@@ -118,10 +118,10 @@ Public Class FormVCxml
                 noeudchampsars_fi.InnerText = VC_table(index, 4)
                 noeudvc.AppendChild(noeudchampsars_fi)
                 'ajout du 06/05/2013
-                'champs densite fi matière
-                Dim noeudchampsdensite_fi As XmlNode = fichierxml.CreateElement("densite")
-                noeudchampsdensite_fi.InnerText = VC_table(index, 5)
-                noeudvc.AppendChild(noeudchampsdensite_fi)
+                'champs densite matière
+                Dim noeudchampsDensite As XmlNode = fichierxml.CreateElement("densite")
+                noeudchampsDensite.InnerText = VC_table(index, 5)
+                noeudvc.AppendChild(noeudchampsDensite)
 
                 fichierxml.DocumentElement.AppendChild(noeudvc)
 

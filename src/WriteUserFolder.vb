@@ -18,10 +18,10 @@ Module WriteUserFolder
     Public Sub InitialisePathUser()
         CreatePathUser()
         Try
-            Dim MyDocumentsFolder As String = Environment.GetEnvironmentVariable("ALLUSERSPROFILE")
-            MyDocumentsFolder = MyDocumentsFolder + "\VeltaVo\TOOL CUT MANAGER"
-            If Directory.Exists(MyDocumentsFolder) Then
-                UserFolder = MyDocumentsFolder
+            Dim AllUsersFolder As String = Environment.GetEnvironmentVariable("ALLUSERSPROFILE")
+            AllUsersFolder = AllUsersFolder + "\VeltaVo\TOOL CUT MANAGER"
+            If Directory.Exists(AllUsersFolder) Then
+                UserFolder = AllUsersFolder
             End If
         Catch ex As Exception
             UserFolder = ""
@@ -33,25 +33,25 @@ Module WriteUserFolder
     ''' the profile folder exists. UserFolder is set to the path either way.
     ''' </summary>
     Public Sub CreatePathUser()
-        Dim MyDocumentsFolder As String = Environment.GetEnvironmentVariable("ALLUSERSPROFILE")
-        Dim affiche As String
+        Dim AllUsersFolder As String = Environment.GetEnvironmentVariable("ALLUSERSPROFILE")
+        Dim dossier As String
 
-        affiche = MyDocumentsFolder.ToString()
-        If Directory.Exists(affiche) Then
-            affiche = affiche + "\VeltaVo"
-            If Directory.Exists(affiche) = False Then
-                Directory.CreateDirectory(affiche)
+        dossier = AllUsersFolder.ToString()
+        If Directory.Exists(dossier) Then
+            dossier = dossier + "\VeltaVo"
+            If Directory.Exists(dossier) = False Then
+                Directory.CreateDirectory(dossier)
             End If
-            If Directory.Exists(affiche) Then
-                affiche = affiche + "\TOOL CUT MANAGER"
-                If Directory.Exists(affiche) = False Then
-                    Directory.CreateDirectory(affiche)
+            If Directory.Exists(dossier) Then
+                dossier = dossier + "\TOOL CUT MANAGER"
+                If Directory.Exists(dossier) = False Then
+                    Directory.CreateDirectory(dossier)
                 End If
             End If
 
         End If
-        affiche = MyDocumentsFolder.ToString() + "\VeltaVo\TOOL CUT MANAGER"
-        UserFolder = affiche
+        dossier = AllUsersFolder.ToString() + "\VeltaVo\TOOL CUT MANAGER"
+        UserFolder = dossier
         '***********************************************************
         Dim folder_img_distant As String
         Dim folder_liste_outils As String
